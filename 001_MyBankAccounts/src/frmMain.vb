@@ -110,7 +110,7 @@ Public Class frmMain
     '*** Update the account type of the selected account ***
     Private Sub cboBankType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboBankType.SelectedIndexChanged
         Dim drvType As DataRowView
-        If cboBankAcc.SelectedIndex >= 0 Then
+        If cboBankAcc.SelectedIndex >= 0 And Not bolNewFg Then
             drvType = cboBankAcc.Items(cboBankAcc.SelectedIndex)
             drvType.Item("Type") = cboBankType.Text
         End If
@@ -205,6 +205,7 @@ Public Class frmMain
     '*** Hide login panel ***
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         pnLogin.Hide()
+        bolNewFg = False
     End Sub
 
     '*** Clear all data store on memory and text boxes ***
@@ -509,7 +510,7 @@ Public Class frmMain
     Public Sub CheckNewAccCallInputPanel()
         Dim msgRes As MsgBoxResult
         Try
-            If cboBankAcc.SelectedIndex = -1 Then
+            If cboBankAcc.SelectedIndex = -1 And Not bolNewFg Then
                 msgRes = MsgBox("Add a new bank account?", MsgBoxStyle.YesNo, "New Account")
                 If msgRes = MsgBoxResult.No Then Exit Sub
                 GetNewAccount()
@@ -559,7 +560,7 @@ Public Class frmMain
     Public Sub CheckNewCardCallInputPanel()
         Dim msgRes As MsgBoxResult
         Try
-            If cboCard.SelectedIndex = -1 Then
+            If cboCard.SelectedIndex = -1 And Not bolNewFg Then
                 msgRes = MsgBox("Add a new credit card?", MsgBoxStyle.YesNo, "New Account")
                 If msgRes = MsgBoxResult.No Then Exit Sub
                 GetNewCard()
