@@ -1,4 +1,3 @@
-Imports System.Collections
 Imports System.ComponentModel
 Imports System.IO
 Imports System.Reflection
@@ -22,6 +21,7 @@ Public Class CustomInstallerTests
     End Function
 
     <Fact> Public Sub AfterInstallWritesSetupBatWithTheQuotedPaths()
+        ' The DLL's path holds no backslash under Mono, so the hook writes in the working folder.
         NewFolder()
         Assert.IsType(Of Win32Exception)(Raise("OnAfterInstall"))
         Assert.Equal("""CESetup.exe"" ""setup.ini""", File.ReadAllText("setup.bat").TrimEnd())
