@@ -20,6 +20,16 @@ Public Class MyBankAccountsTests
         Return CType(combo.SelectedItem, DataRowView)(column).ToString()
     End Function
 
+    ''' <summary>Edits each field in turn; the keyboard is up only while it has the focus.</summary>
+    Private Shared Sub AssertEditsStored(combo As ComboBox, ParamArray fields As (Field As TextBox, Column As String)())
+        Dim form As frmMain = CType(combo.FindForm(), frmMain)
+        For Each field In fields
+            Assert.True(Edit(field.Field, field.Column & " typed"))
+            Assert.False(form.InputPanel1.Enabled)
+            Assert.Equal(field.Column & " typed", Stored(combo, field.Column))
+        Next
+    End Sub
+
     Private Shared Sub AddSecondAccount()
         AddRow("Acc", "Second", "42", "555-0199", "Main", "Current Account", "ATM-7", "1111", "555-0142", "2222", "Call first", "bank.example", "me", "secret")
         AddRow("CrCard", "Gold", "Second", "4111", "1234", "987", "12/30", "VISA")
@@ -96,13 +106,9 @@ Public Class MyBankAccountsTests
     <Fact> Public Sub LeavingAFieldStoresItOnTheSelectedAccount()
         form = Start()
         form.cboBankAcc.SelectedIndex = 0
-        For Each field In {(form.txtAccNo, "AccNo"), (form.txtPhone, "PhoneNo"), (form.txtRemarks, "Remarks"), (form.txtATMCardNo, "ATMCardNo"),
-                           (form.txtATMPin, "ATMPin"), (form.txtPhoneNo, "PBankNo"), (form.txtPhonePin, "PBankPIN"), (form.txtPhoneRemarks, "PRemarks"),
-                           (form.txtURL, "NetURL"), (form.txtUserNm, "NetUser"), (form.txtPW, "NetPW")}
-            Assert.True(Edit(field.Item1, field.Item2 & " typed"))
-            Assert.False(form.InputPanel1.Enabled)
-            Assert.Equal(field.Item2 & " typed", Stored(form.cboBankAcc, field.Item2))
-        Next
+        AssertEditsStored(form.cboBankAcc, (form.txtAccNo, "AccNo"), (form.txtPhone, "PhoneNo"), (form.txtRemarks, "Remarks"), (form.txtATMCardNo, "ATMCardNo"),
+                          (form.txtATMPin, "ATMPin"), (form.txtPhoneNo, "PBankNo"), (form.txtPhonePin, "PBankPIN"), (form.txtPhoneRemarks, "PRemarks"),
+                          (form.txtURL, "NetURL"), (form.txtUserNm, "NetUser"), (form.txtPW, "NetPW"))
         form.tabMain.SelectedTab = form.tabBank
         form.cboBankType.SelectedIndex = 3
         Assert.Equal("Loan Account", Stored(form.cboBankAcc, "Type"))
@@ -138,11 +144,7 @@ Public Class MyBankAccountsTests
         form.cboCard.SelectedIndex = 1
         Assert.Equal({"5500", "4321", "123", "01/29", "MASTER"},
                      {form.txtCardNo.Text, form.txtCardPIN.Text, form.txtCVC.Text, form.txtCardExp.Text, form.cboCardComp.Text})
-        For Each field In {(form.txtCardNo, "CardNo"), (form.txtCardPIN, "CardPin"), (form.txtCVC, "CardCVC"), (form.txtCardExp, "ExpDate")}
-            Assert.True(Edit(field.Item1, field.Item2 & " typed"))
-            Assert.False(form.InputPanel1.Enabled)
-            Assert.Equal(field.Item2 & " typed", Stored(form.cboCard, field.Item2))
-        Next
+        AssertEditsStored(form.cboCard, (form.txtCardNo, "CardNo"), (form.txtCardPIN, "CardPin"), (form.txtCVC, "CardCVC"), (form.txtCardExp, "ExpDate"))
         form.cboCardComp.SelectedIndex = 3
         Assert.Equal("VISA", Stored(form.cboCard, "CardTyp"))
     End Sub
