@@ -17,20 +17,40 @@ Public Class CustomInstallerTests
     Private Shared Function Raise(hook As String) As Exception
         Dim installer As New CustomInstaller.Installer
         Dim method As MethodInfo = GetType(Configuration.Install.Installer).GetMethod(hook, BindingFlags.NonPublic Or BindingFlags.Instance)
-        Return Assert.Throws(Of TargetInvocationException)(Sub() method.Invoke(installer, {New Hashtable})).InnerException
+        Try
+            method.Invoke(installer, {New Hashtable})
+        Catch ex As TargetInvocationException
+            Return ex.InnerException
+        End Try
+        Return Nothing
     End Function
+
+    ''' <summary>Writes the manager's path as the device sync software does, or with Nothing removes the key.</summary>
+    Private Shared Sub RegisterManager(managerPath As String)
+        Const key As String = "Software\Microsoft\Windows\CurrentVersion\App Paths\CEAppMgr.exe"
+        If managerPath Is Nothing Then
+            Registry.LocalMachine.DeleteSubKeyTree(key, False)
+        Else
+            Using written As RegistryKey = Registry.LocalMachine.CreateSubKey(key)
+                written.SetValue("", managerPath)
+            End Using
+        End If
+    End Sub
 
     <Fact> Public Sub AfterInstallWritesSetupBatWithTheQuotedPaths()
         ' The DLL's path holds no backslash under Mono, so the hook writes in the working folder.
-        NewFolder()
+        RegisterManager(Path.Combine(NewFolder(), "CEAppMgr.exe"))
         Assert.IsType(Of Win32Exception)(Raise("OnAfterInstall"))
         Assert.Equal("""CESetup.exe"" ""setup.ini""", File.ReadAllText("setup.bat").TrimEnd())
     End Sub
 
     <Fact> Public Sub AfterUninstallStartsTheManagerPathReadFromTheRegistry()
-        Using key As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\App Paths\CEAppMgr.exe")
-            key.SetValue("", Path.Combine(NewFolder(), "CEAppMgr.exe"))
-        End Using
+        RegisterManager(Path.Combine(NewFolder(), "CEAppMgr.exe"))
         Assert.IsType(Of Win32Exception)(Raise("OnAfterUninstall"))
+    End Sub
+
+    <Fact> Public Sub AfterUninstallWithoutTheManagerSaysSoAndStartsNothing()
+        RegisterManager(Nothing)
+        Assert.Equal({"Could not find app manager"}, Answer(Sub() Assert.Null(Raise("OnAfterUninstall")), "OK"))
     End Sub
 End Class

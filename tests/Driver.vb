@@ -56,8 +56,11 @@ Friend Module Driver
                 Next
             End Sub
         timer.Start()
-        action()
-        timer.Dispose()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
         Return said
     End Function
 

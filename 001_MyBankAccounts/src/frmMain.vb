@@ -144,6 +144,9 @@ Public Class frmMain
             msgRes = MsgBox("Delete account " & Trim(cboBankAcc.Text) & "?", MsgBoxStyle.YesNo, "Delete account")
             If msgRes = MsgBoxResult.Yes Then
                 intIdx = cboBankAcc.SelectedIndex
+                For Each drCard As DataRow In dsData.Tables("CrCard").Select("AccName = '" & Replace(dvAccount(intIdx).Item("AccName").ToString(), "'", "''") & "'")
+                    drCard.Delete()
+                Next
                 dvAccount.Delete(intIdx)
                 cboBankAcc.Refresh()
                 cboBankAcc.SelectedIndex = -1

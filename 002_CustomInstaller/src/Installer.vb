@@ -55,7 +55,12 @@ Imports System.Windows.Forms
 
         ' The key's default value, read with the empty name, holds the application manager's path.
         rg = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\App Paths\CEAppMgr.exe")
+        If rg Is Nothing Then
+            MessageBox.Show("Could not find app manager")
+            Exit Sub
+        End If
         CeAppManagerPath = CType(rg.GetValue(""), String)
+        rg.Close()
 
         System.Diagnostics.Process.Start(String.Format("""{0}""", CeAppManagerPath))
 
@@ -77,7 +82,8 @@ Imports System.Windows.Forms
         ' Both paths are quoted so that folders containing spaces still give two arguments.
         CommandLine = """" + ceSetupPath + """" + " " + """" + arg + """"
 
-        If Not (ceSetupPath Is Nothing) Then
+        If Not (rg Is Nothing) Then
+            rg.Close()
             If arg Is Nothing Then
                 MessageBox.Show("Invalid arguement")
                 Exit Sub
