@@ -505,7 +505,7 @@ Public Class frmMain
     Private Sub txtNewPW_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
         InputPanel1.Enabled = True
     End Sub
-    Private Sub ttxtNewPW2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNewPW2.GotFocus
+    Private Sub txtNewPW2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNewPW2.GotFocus
         InputPanel1.Enabled = True
     End Sub
 
