@@ -109,19 +109,19 @@ Public Class frmMain
 
     '*** Update the account type of the selected account ***
     Private Sub cboBankType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboBankType.SelectedIndexChanged
-        Dim drvType As DataRowView
+        Dim drvAcc As DataRowView
         If cboBankAcc.SelectedIndex >= 0 And Not bolNewFg Then
-            drvType = cboBankAcc.Items(cboBankAcc.SelectedIndex)
-            drvType.Item("Type") = cboBankType.Text
+            drvAcc = cboBankAcc.Items(cboBankAcc.SelectedIndex)
+            drvAcc.Item("Type") = cboBankType.Text
         End If
     End Sub
 
     '*** Update the card type of the selected credit card ***
     Private Sub cboCardComp_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCardComp.SelectedIndexChanged
-        Dim drvType As DataRowView
+        Dim drvCard As DataRowView
         If cboCard.SelectedIndex >= 0 Then
-            drvType = cboCard.Items(cboCard.SelectedIndex)
-            drvType.Item("CardTyp") = cboCardComp.Text
+            drvCard = cboCard.Items(cboCard.SelectedIndex)
+            drvCard.Item("CardTyp") = cboCardComp.Text
         End If
     End Sub
 
@@ -416,25 +416,25 @@ Public Class frmMain
 
     '*** Bind account data to text box objects ***
     Private Sub BindAccData()
-        Dim drvType As DataRowView
+        Dim drvAcc As DataRowView
         Dim strType As String
         If bolNewFg Then Exit Sub
-        drvType = cboBankAcc.Items(cboBankAcc.SelectedIndex)
+        drvAcc = cboBankAcc.Items(cboBankAcc.SelectedIndex)
         Try
-            txtAccNo.Text = drvType.Item("AccNo")
-            txtPhone.Text = drvType.Item("PhoneNo")
-            txtRemarks.Text = drvType.Item("Remarks")
-            strType = drvType.Item("Type")
+            txtAccNo.Text = drvAcc.Item("AccNo")
+            txtPhone.Text = drvAcc.Item("PhoneNo")
+            txtRemarks.Text = drvAcc.Item("Remarks")
+            strType = drvAcc.Item("Type")
             cboBankType.Text = strType
-            txtATMCardNo.Text = drvType.Item("ATMCardNo")
-            txtATMPin.Text = drvType.Item("ATMPin")
-            txtPhoneNo.Text = drvType.Item("PBankNo")
-            txtPhonePin.Text = drvType.Item("PBankPIN")
-            txtPhoneRemarks.Text = drvType.Item("PRemarks")
-            txtURL.Text = drvType.Item("NetURL")
-            txtUserNm.Text = drvType.Item("NetUser")
-            txtPW.Text = drvType.Item("NetPW")
-            strCardRowFilter = "AccName = '" & Replace(drvType.Item("AccName").ToString(), "'", "''") & "'"
+            txtATMCardNo.Text = drvAcc.Item("ATMCardNo")
+            txtATMPin.Text = drvAcc.Item("ATMPin")
+            txtPhoneNo.Text = drvAcc.Item("PBankNo")
+            txtPhonePin.Text = drvAcc.Item("PBankPIN")
+            txtPhoneRemarks.Text = drvAcc.Item("PRemarks")
+            txtURL.Text = drvAcc.Item("NetURL")
+            txtUserNm.Text = drvAcc.Item("NetUser")
+            txtPW.Text = drvAcc.Item("NetPW")
+            strCardRowFilter = "AccName = '" & Replace(drvAcc.Item("AccName").ToString(), "'", "''") & "'"
             If dvCard.RowFilter <> strCardRowFilter Then
                 dvCard.RowFilter = strCardRowFilter
                 cboCard.DataSource = dvCard
@@ -448,14 +448,14 @@ Public Class frmMain
 
     '*** Bind credit card data to text box objects ***
     Private Sub BindCardData()
-        Dim drvType As DataRowView
+        Dim drvCard As DataRowView
         Try
-            drvType = cboCard.Items(cboCard.SelectedIndex)
-            txtCardNo.Text = drvType.Item("CardNo")
-            txtCardPIN.Text = drvType.Item("CardPin")
-            txtCVC.Text = drvType.Item("CardCVC")
-            txtCardExp.Text = drvType.Item("ExpDate")
-            cboCardComp.Text = drvType.Item("CardTyp")
+            drvCard = cboCard.Items(cboCard.SelectedIndex)
+            txtCardNo.Text = drvCard.Item("CardNo")
+            txtCardPIN.Text = drvCard.Item("CardPin")
+            txtCVC.Text = drvCard.Item("CardCVC")
+            txtCardExp.Text = drvCard.Item("ExpDate")
+            cboCardComp.Text = drvCard.Item("CardTyp")
         Catch ex As Exception
             MsgBox("Error message" + ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "Error")
             Exit Sub
@@ -680,34 +680,34 @@ Public Class frmMain
 
     '*** When credit card is entered, update the information on the memory ***
     Private Sub txtCardNo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCardNo.LostFocus
-        Dim drvAcc As DataRowView
+        Dim drvCard As DataRowView
         If cboCard.SelectedIndex <> -1 Then
-            drvAcc = cboCard.Items(cboCard.SelectedIndex)
-            drvAcc.Item("CardNo") = txtCardNo.Text
+            drvCard = cboCard.Items(cboCard.SelectedIndex)
+            drvCard.Item("CardNo") = txtCardNo.Text
         End If
         InputPanel1.Enabled = False
     End Sub
     Private Sub txtCardPIN_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCardPIN.LostFocus
-        Dim drvAcc As DataRowView
+        Dim drvCard As DataRowView
         If cboCard.SelectedIndex <> -1 Then
-            drvAcc = cboCard.Items(cboCard.SelectedIndex)
-            drvAcc.Item("CardPin") = txtCardPIN.Text
+            drvCard = cboCard.Items(cboCard.SelectedIndex)
+            drvCard.Item("CardPin") = txtCardPIN.Text
         End If
         InputPanel1.Enabled = False
     End Sub
     Private Sub txtCVC_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCVC.LostFocus
-        Dim drvAcc As DataRowView
+        Dim drvCard As DataRowView
         If cboCard.SelectedIndex <> -1 Then
-            drvAcc = cboCard.Items(cboCard.SelectedIndex)
-            drvAcc.Item("CardCVC") = txtCVC.Text
+            drvCard = cboCard.Items(cboCard.SelectedIndex)
+            drvCard.Item("CardCVC") = txtCVC.Text
         End If
         InputPanel1.Enabled = False
     End Sub
     Private Sub txtCardExp_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCardExp.LostFocus
-        Dim drvAcc As DataRowView
+        Dim drvCard As DataRowView
         If cboCard.SelectedIndex <> -1 Then
-            drvAcc = cboCard.Items(cboCard.SelectedIndex)
-            drvAcc.Item("ExpDate") = txtCardExp.Text
+            drvCard = cboCard.Items(cboCard.SelectedIndex)
+            drvCard.Item("ExpDate") = txtCardExp.Text
         End If
         InputPanel1.Enabled = False
     End Sub
