@@ -417,15 +417,13 @@ Public Class frmMain
     '*** Bind account data to text box objects ***
     Private Sub BindAccData()
         Dim drvAcc As DataRowView
-        Dim strType As String
         If bolNewFg Then Exit Sub
         drvAcc = cboBankAcc.Items(cboBankAcc.SelectedIndex)
         Try
             txtAccNo.Text = drvAcc.Item("AccNo")
             txtPhone.Text = drvAcc.Item("PhoneNo")
             txtRemarks.Text = drvAcc.Item("Remarks")
-            strType = drvAcc.Item("Type")
-            cboBankType.Text = strType
+            cboBankType.Text = drvAcc.Item("Type")
             txtATMCardNo.Text = drvAcc.Item("ATMCardNo")
             txtATMPin.Text = drvAcc.Item("ATMPin")
             txtPhoneNo.Text = drvAcc.Item("PBankNo")
